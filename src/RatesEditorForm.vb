@@ -1352,10 +1352,11 @@ Public Class RatesEditorForm
 
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
+            SqlCmd.CommandText = "SELECT 1"
             mySqlDa.SelectCommand = SqlCmd
 
             '===================
-            'Ignore Error Point
+            'A trivial query, so only a failing connection shows a message
             '===================
 
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
