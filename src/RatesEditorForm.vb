@@ -56,7 +56,7 @@ Public Class RatesEditorForm
             ' Parsed with the invariant culture, so the decimal separator is always '.'. "1.5" is
             ' one and a half, while "1,5" or an empty box throws FormatException into the Catch
             ' below. The parse runs before ExecuteReader, so a bad value changes no rows.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox1.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox1.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             ' Runs the UPDATE. The statement returns no rows; the reader only serves to execute
             ' it.
@@ -93,7 +93,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' Same parsing rule as the Exp row: invariant culture, '.' as the separator, and a
             ' parse failure stops the step before any row changes.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox2.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox2.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Skill Point Rate Has Been Updated")
@@ -123,7 +123,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox3.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox3.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Gold Rate Has Been Updated")
@@ -163,7 +163,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' One value feeds all twenty statements. Rate 2 doubles every drop column at once, for
             ' example 10 and 25 become 20 and 50.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox4.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox4.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Drop Rate Has Been Updated")
@@ -215,7 +215,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' The same affintytxt value also drives button17_Click and both affinity steps of
             ' button11_Click.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Affinity Max Vaule Has Been Increased")
@@ -810,7 +810,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Affinity Item/Gold Need Rate Has Been Updated")
@@ -842,7 +842,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(exptxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(exptxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Exp Rate Has Been Updated ")
@@ -871,7 +871,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(sptxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(sptxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Skill Point Rate Has Been Updated")
@@ -901,7 +901,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(goldtxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(goldtxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Gold Rate Has Been Updated")
@@ -936,7 +936,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(drtxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(drtxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Drop Rate Has Been Updated")
@@ -967,7 +967,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' Aftxt is the only affinity box on the Decrease tab. It also drives button18_Click
             ' and both affinity steps of button12_Click.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Affinity Max Vaule Has Been Decreased")
@@ -1000,7 +1000,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' Reads the same boxes as the single-row Update buttons, so one press here equals
             ' pressing those six buttons once each.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox1.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox1.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1023,7 +1023,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox2.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox2.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1047,7 +1047,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox3.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox3.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1078,7 +1078,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox4.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(TextBox4.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1103,7 +1103,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' affintytxt scales both a_maxvalue here and a_needitemcount in the next step, so both
             ' grow by the same factor.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1126,7 +1126,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(affintytxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             ' Shown only when the last step succeeds. Earlier failures have already shown their
@@ -1163,7 +1163,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             MsgBox("Affinity Item/Gold Need Rate Has Been Decreased")
@@ -1193,7 +1193,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(exptxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(exptxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1215,7 +1215,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(sptxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(sptxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1237,7 +1237,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(goldtxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(goldtxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1263,7 +1263,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(drtxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(drtxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1285,7 +1285,7 @@ Public Class RatesEditorForm
             Dim SqlCmd As New MySqlCommand()
             SqlCmd.Connection = Me.MySqlConnection
             SqlCmd.CommandText = sql
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
 
@@ -1311,7 +1311,7 @@ Public Class RatesEditorForm
             SqlCmd.CommandText = sql
             ' Same Aftxt value as the previous step, so max value and need are divided by the same
             ' factor.
-            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, CultureInfo.InvariantCulture))
+            SqlCmd.Parameters.AddWithValue("@rate", Double.Parse(Aftxt.Text, NumberStyles.Float, CultureInfo.InvariantCulture))
             mySqlDa.SelectCommand = SqlCmd
             Dim R As MySqlDataReader = SqlCmd.ExecuteReader
             ' Shown only when the last step succeeds. Earlier failures have already shown their
