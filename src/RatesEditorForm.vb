@@ -70,6 +70,7 @@ Public Class RatesEditorForm
         Catch ex As Exception
             ' Every failure lands here, whether opening the connection, parsing the rate or
             ' executing the SQL. The message box is the only report.
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -102,6 +103,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -132,6 +134,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -146,6 +149,7 @@ Public Class RatesEditorForm
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
             MySqlConnection.Open()
+            MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
@@ -172,6 +176,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -192,6 +197,7 @@ Public Class RatesEditorForm
         Dim MySqlUser As String = configSR.ReadLine()
         Dim MySqlPass As String = configSR.ReadLine()
         Dim MySqlDB As String = configSR.ReadLine()
+        configSR.Close()
         lol1.Text = MySqlHost
         lol2.Text = MySqlUser
         lol3.Text = MySqlPass
@@ -224,6 +230,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -261,6 +268,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -296,6 +304,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -319,6 +328,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -342,6 +352,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -369,6 +380,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -403,6 +415,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -425,6 +438,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -448,6 +462,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -470,6 +485,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -493,6 +509,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -519,6 +536,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -551,6 +569,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -575,6 +594,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -598,6 +618,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -621,6 +642,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -644,6 +666,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -667,6 +690,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -690,6 +714,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -713,6 +738,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -736,6 +762,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -759,6 +786,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -787,6 +815,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
 
             MsgBox(ex.Message)
         End Try
@@ -819,6 +848,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -851,6 +881,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -880,6 +911,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -910,6 +942,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -924,6 +957,7 @@ Public Class RatesEditorForm
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
             MySqlConnection.Open()
+            MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
@@ -945,6 +979,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -976,6 +1011,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -1008,6 +1044,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1032,6 +1069,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1056,6 +1094,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1067,6 +1106,7 @@ Public Class RatesEditorForm
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
             MySqlConnection.Open()
+            MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
@@ -1087,6 +1127,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1112,6 +1153,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1137,6 +1179,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1171,6 +1214,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -1200,6 +1244,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1222,6 +1267,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1244,6 +1290,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1252,6 +1299,7 @@ Public Class RatesEditorForm
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
             MySqlConnection.Open()
+            MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
             MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
@@ -1271,6 +1319,7 @@ Public Class RatesEditorForm
             R.Close()
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1294,6 +1343,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1322,6 +1372,7 @@ Public Class RatesEditorForm
 
 
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
 
@@ -1363,6 +1414,7 @@ Public Class RatesEditorForm
             MySqlConnection.Close()
             R.Close()
         Catch ex As Exception
+            MySqlConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
