@@ -20,10 +20,10 @@ Partial Class RatesEditorForm
     Private Label2 As System.Windows.Forms.Label
     Private Label3 As System.Windows.Forms.Label
     Private Label4 As System.Windows.Forms.Label
-    Private lol1 As System.Windows.Forms.TextBox
-    Private lol2 As System.Windows.Forms.TextBox
-    Private lol3 As System.Windows.Forms.TextBox
-    Private lol4 As System.Windows.Forms.TextBox
+    Private hosttxt As System.Windows.Forms.TextBox
+    Private usertxt As System.Windows.Forms.TextBox
+    Private passtxt As System.Windows.Forms.TextBox
+    Private dbtxt As System.Windows.Forms.TextBox
     Private Button1 As System.Windows.Forms.Button
     Private Button2 As System.Windows.Forms.Button
     Private Button3 As System.Windows.Forms.Button
@@ -87,10 +87,10 @@ Partial Class RatesEditorForm
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.lol1 = New System.Windows.Forms.TextBox()
-        Me.lol2 = New System.Windows.Forms.TextBox()
-        Me.lol3 = New System.Windows.Forms.TextBox()
-        Me.lol4 = New System.Windows.Forms.TextBox()
+        Me.hosttxt = New System.Windows.Forms.TextBox()
+        Me.usertxt = New System.Windows.Forms.TextBox()
+        Me.passtxt = New System.Windows.Forms.TextBox()
+        Me.dbtxt = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
@@ -213,33 +213,33 @@ Partial Class RatesEditorForm
         Me.Label4.TabIndex = 7
         Me.Label4.Text = "Drop Rate :"
         '
-        'lol1
+        'hosttxt
         '
-        Me.lol1.Location = New System.Drawing.Point(91, 37)
-        Me.lol1.Name = "lol1"
-        Me.lol1.Size = New System.Drawing.Size(158, 20)
-        Me.lol1.TabIndex = 8
+        Me.hosttxt.Location = New System.Drawing.Point(91, 37)
+        Me.hosttxt.Name = "hosttxt"
+        Me.hosttxt.Size = New System.Drawing.Size(158, 20)
+        Me.hosttxt.TabIndex = 8
         '
-        'lol2
+        'usertxt
         '
-        Me.lol2.Location = New System.Drawing.Point(91, 65)
-        Me.lol2.Name = "lol2"
-        Me.lol2.Size = New System.Drawing.Size(158, 20)
-        Me.lol2.TabIndex = 9
+        Me.usertxt.Location = New System.Drawing.Point(91, 65)
+        Me.usertxt.Name = "usertxt"
+        Me.usertxt.Size = New System.Drawing.Size(158, 20)
+        Me.usertxt.TabIndex = 9
         '
-        'lol3
+        'passtxt
         '
-        Me.lol3.Location = New System.Drawing.Point(91, 93)
-        Me.lol3.Name = "lol3"
-        Me.lol3.Size = New System.Drawing.Size(158, 20)
-        Me.lol3.TabIndex = 10
+        Me.passtxt.Location = New System.Drawing.Point(91, 93)
+        Me.passtxt.Name = "passtxt"
+        Me.passtxt.Size = New System.Drawing.Size(158, 20)
+        Me.passtxt.TabIndex = 10
         '
-        'lol4
+        'dbtxt
         '
-        Me.lol4.Location = New System.Drawing.Point(91, 121)
-        Me.lol4.Name = "lol4"
-        Me.lol4.Size = New System.Drawing.Size(158, 20)
-        Me.lol4.TabIndex = 11
+        Me.dbtxt.Location = New System.Drawing.Point(91, 121)
+        Me.dbtxt.Name = "dbtxt"
+        Me.dbtxt.Size = New System.Drawing.Size(158, 20)
+        Me.dbtxt.TabIndex = 11
         '
         'Button1
         '
@@ -321,12 +321,12 @@ Partial Class RatesEditorForm
         '
         Me.groupBox1.Controls.Add(Me.Label5)
         Me.groupBox1.Controls.Add(Me.Label8)
-        Me.groupBox1.Controls.Add(Me.lol1)
+        Me.groupBox1.Controls.Add(Me.hosttxt)
         Me.groupBox1.Controls.Add(Me.Label7)
-        Me.groupBox1.Controls.Add(Me.lol2)
+        Me.groupBox1.Controls.Add(Me.usertxt)
         Me.groupBox1.Controls.Add(Me.Label6)
-        Me.groupBox1.Controls.Add(Me.lol3)
-        Me.groupBox1.Controls.Add(Me.lol4)
+        Me.groupBox1.Controls.Add(Me.passtxt)
+        Me.groupBox1.Controls.Add(Me.dbtxt)
         Me.groupBox1.Location = New System.Drawing.Point(527, 49)
         Me.groupBox1.Name = "groupBox1"
         Me.groupBox1.Size = New System.Drawing.Size(283, 179)

@@ -40,10 +40,10 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            ' Values are used in the order host, user id, password, database. The lol boxes sit in
+            ' Values are used in the order host, user id, password, database. The four boxes sit in
             ' groupBox1, which is set not visible, so in practice they hold only what Main_Load
             ' read from Config.cfg.
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -83,7 +83,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -116,7 +116,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -147,12 +147,12 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -198,10 +198,10 @@ Public Class RatesEditorForm
         Dim MySqlPass As String = configSR.ReadLine()
         Dim MySqlDB As String = configSR.ReadLine()
         configSR.Close()
-        lol1.Text = MySqlHost
-        lol2.Text = MySqlUser
-        lol3.Text = MySqlPass
-        lol4.Text = MySqlDB
+        hosttxt.Text = MySqlHost
+        usertxt.Text = MySqlUser
+        passtxt.Text = MySqlPass
+        dbtxt.Text = MySqlDB
     End Sub
 
     ''' <summary>
@@ -211,7 +211,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -252,7 +252,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -287,7 +287,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -314,7 +314,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -337,7 +337,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -361,7 +361,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -400,7 +400,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -424,7 +424,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -447,7 +447,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -471,7 +471,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -494,7 +494,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -518,7 +518,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
@@ -554,7 +554,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -578,7 +578,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -603,7 +603,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -627,7 +627,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -651,7 +651,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -675,7 +675,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -699,7 +699,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -723,7 +723,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -747,7 +747,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -771,7 +771,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -795,7 +795,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
 
             MySqlConnection.Open()
@@ -831,7 +831,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -862,7 +862,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -894,7 +894,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -924,7 +924,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -955,12 +955,12 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -992,7 +992,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1026,7 +1026,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1051,7 +1051,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1076,7 +1076,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1104,12 +1104,12 @@ Public Class RatesEditorForm
 
 
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1134,7 +1134,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1160,7 +1160,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1198,7 +1198,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1229,7 +1229,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1251,7 +1251,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1274,7 +1274,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1297,12 +1297,12 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             MySqlConnection.Close()
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1326,7 +1326,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1351,7 +1351,7 @@ Public Class RatesEditorForm
         Try
             ' Connection String
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()
 
@@ -1396,7 +1396,7 @@ Public Class RatesEditorForm
         '//////////////////////////////////////////////////
         Try
             MySqlConnection = New MySqlConnection()
-            MySqlConnection.ConnectionString = ("server=" + (lol1.Text + (";User id=" + (lol2.Text + (";Password=" + (lol3.Text + (";database=" + (lol4.Text))))))))
+            MySqlConnection.ConnectionString = ("server=" + (hosttxt.Text + (";User id=" + (usertxt.Text + (";Password=" + (passtxt.Text + (";database=" + (dbtxt.Text))))))))
 
             MySqlConnection.Open()
             Dim mySqlDa As New MySqlDataAdapter()

@@ -28,7 +28,7 @@ Public Class RatesEditorFormTests
         Dim texts = RunForm(Sub(form)
                                 seen.Add(form.Text)
                                 seen.Add(CType(form.Controls.Find("tabControl1", True)(0), TabControl).TabPages.Count.ToString())
-                                For Each box In {"lol1", "lol2", "lol3", "lol4"}
+                                For Each box In {"hosttxt", "usertxt", "passtxt", "dbtxt"}
                                     seen.Add(form.Controls.Find(box, True)(0).Text)
                                 Next
                             End Sub)
@@ -87,7 +87,7 @@ Public Class RatesEditorFormTests
     <Fact>
     Sub WrongPassword_ShowsTheServersMessageAndChangesNoRow()
         Dim expected = Rows()
-        Dim texts = Press(0, "button1", "textBox1", "2", "lol3", "wrong")
+        Dim texts = Press(0, "button1", "textBox1", "2", "passtxt", "wrong")
         Assert.Contains("Access denied for user", Assert.Single(texts))
         Assert.Equal(expected, Rows())
     End Sub
@@ -113,7 +113,7 @@ Public Class RatesEditorFormTests
     <Fact>
     Sub ConnectionLabel_SpeaksOnlyWhenTheConnectionFails()
         Assert.Empty(Press(0, "MySqlConnectionStatus"))
-        Assert.Contains("Access denied for user", Assert.Single(Press(0, "MySqlConnectionStatus", "lol3", "wrong")))
+        Assert.Contains("Access denied for user", Assert.Single(Press(0, "MySqlConnectionStatus", "passtxt", "wrong")))
     End Sub
 
     ''' <summary>Runs a new form until act has run on it, closing each message box as it opens; returns their texts.</summary>
