@@ -680,10 +680,10 @@ Partial Class RatesEditorForm
         Me.MySqlConnectionStatus.Size = New System.Drawing.Size(105, 17)
         Me.MySqlConnectionStatus.Text = "MySql Connection"
         Me.MySqlConnectionStatus.VisitedLinkColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        AddHandler Me.MySqlConnectionStatus.Click, AddressOf Me.MySqlConnection1_Click
-        AddHandler Me.MySqlConnectionStatus.QueryAccessibilityHelp, AddressOf Me.MySqlConnection1_QueryAccessibilityHelp
-        AddHandler Me.MySqlConnectionStatus.TextChanged, AddressOf Me.MySqlConnection1_Click
-        AddHandler Me.MySqlConnectionStatus.VisibleChanged, AddressOf Me.MySqlConnection1_Click
+        AddHandler Me.MySqlConnectionStatus.Click, AddressOf Me.MySqlConnectionStatus_Click
+        AddHandler Me.MySqlConnectionStatus.QueryAccessibilityHelp, AddressOf Me.MySqlConnectionStatus_QueryAccessibilityHelp
+        AddHandler Me.MySqlConnectionStatus.TextChanged, AddressOf Me.MySqlConnectionStatus_Click
+        AddHandler Me.MySqlConnectionStatus.VisibleChanged, AddressOf Me.MySqlConnectionStatus_Click
         '
         'toolStripProgressBar1
         '

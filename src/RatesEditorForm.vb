@@ -1381,7 +1381,7 @@ Public Class RatesEditorForm
     Private Sub editToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub MySqlConnection1_QueryAccessibilityHelp(ByVal sender As Object, ByVal e As System.Windows.Forms.QueryAccessibilityHelpEventArgs)
+    Private Sub MySqlConnectionStatus_QueryAccessibilityHelp(ByVal sender As Object, ByVal e As System.Windows.Forms.QueryAccessibilityHelpEventArgs)
 
     End Sub
 
@@ -1390,7 +1390,7 @@ Public Class RatesEditorForm
     ''' label, so it also runs when that label's text or visibility changes, not only on a click. It
     ''' opens a connection from the config boxes, and any exception ends in a message box.
     ''' </summary>
-    Private Sub MySqlConnection1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MySqlConnectionStatus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         '//////////////////////////////////////////////////
         'Auto Connect To The MySql & Room For Error Points
         '//////////////////////////////////////////////////
